@@ -30,7 +30,7 @@ Partial Class Form1
         Me.btnExibirDatasPorCultura = New System.Windows.Forms.Button()
         Me.btnNumeros = New System.Windows.Forms.Button()
         Me.txtNumeros = New System.Windows.Forms.TextBox()
-        Me.btnNumerosSimbolo = New System.Windows.Forms.TextBox()
+        Me.txtNumerosSimbolo = New System.Windows.Forms.TextBox()
         Me.btnExibeNumerosSimbolos = New System.Windows.Forms.Button()
         Me.txtNumero = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -108,13 +108,13 @@ Partial Class Form1
         Me.txtNumeros.Size = New System.Drawing.Size(241, 173)
         Me.txtNumeros.TabIndex = 7
         '
-        'btnNumerosSimbolo
+        'txtNumerosSimbolo
         '
-        Me.btnNumerosSimbolo.Location = New System.Drawing.Point(556, 43)
-        Me.btnNumerosSimbolo.Multiline = True
-        Me.btnNumerosSimbolo.Name = "btnNumerosSimbolo"
-        Me.btnNumerosSimbolo.Size = New System.Drawing.Size(212, 156)
-        Me.btnNumerosSimbolo.TabIndex = 8
+        Me.txtNumerosSimbolo.Location = New System.Drawing.Point(556, 43)
+        Me.txtNumerosSimbolo.Multiline = True
+        Me.txtNumerosSimbolo.Name = "txtNumerosSimbolo"
+        Me.txtNumerosSimbolo.Size = New System.Drawing.Size(212, 156)
+        Me.txtNumerosSimbolo.TabIndex = 8
         '
         'btnExibeNumerosSimbolos
         '
@@ -168,7 +168,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.txtNumero)
         Me.Controls.Add(Me.btnExibeNumerosSimbolos)
-        Me.Controls.Add(Me.btnNumerosSimbolo)
+        Me.Controls.Add(Me.txtNumerosSimbolo)
         Me.Controls.Add(Me.txtNumeros)
         Me.Controls.Add(Me.btnNumeros)
         Me.Controls.Add(Me.btnExibirDatasPorCultura)
@@ -191,7 +191,7 @@ Partial Class Form1
     Friend WithEvents btnExibirDatasPorCultura As System.Windows.Forms.Button
     Friend WithEvents btnNumeros As System.Windows.Forms.Button
     Friend WithEvents txtNumeros As System.Windows.Forms.TextBox
-    Friend WithEvents btnNumerosSimbolo As System.Windows.Forms.TextBox
+    Friend WithEvents txtNumerosSimbolo As System.Windows.Forms.TextBox
     Friend WithEvents btnExibeNumerosSimbolos As System.Windows.Forms.Button
     Friend WithEvents txtNumero As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button

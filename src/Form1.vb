@@ -133,19 +133,19 @@ Public Class Form1
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
         ' Only the symbol and separators follow the culture, and the amount is never converted.
         ' For example, en-US gives $5,123,456.00.
-        btnNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
+        txtNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
 
         Thread.CurrentThread.CurrentCulture = New CultureInfo("vi-VN")
-        btnNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
+        txtNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
 
         Thread.CurrentThread.CurrentCulture = New CultureInfo("fi-FI")
-        btnNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
+        txtNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
 
         Thread.CurrentThread.CurrentCulture = New CultureInfo("fr-CH")
-        btnNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
+        txtNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
 
         Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
-        btnNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
+        txtNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click

@@ -99,7 +99,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub ExibirNumerosSimbolo_FormataComCEmCincoCulturas()
         Using _form = NovoForm()
-            Dim _linhas = Clicar(_form, "btnExibeNumerosSimbolos", "btnNumerosSimbolo")
+            Dim _linhas = Clicar(_form, "btnExibeNumerosSimbolos", "txtNumerosSimbolo")
             Assert.Equal(5, _linhas.Length)
             Assert.Equal("English (United States) : $5,123,456.00", _linhas(0))
             Assert.StartsWith("French (Switzerland) : ", _linhas(3))
