@@ -23,7 +23,7 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.btnExecutar = New System.Windows.Forms.Button()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.txtCultura = New System.Windows.Forms.TextBox()
         Me.btnCulturas = New System.Windows.Forms.Button()
         Me.lstCulturas = New System.Windows.Forms.ListBox()
         Me.txtDatasHorarios = New System.Windows.Forms.TextBox()
@@ -33,7 +33,7 @@ Partial Class Form1
         Me.txtNumerosSimbolo = New System.Windows.Forms.TextBox()
         Me.btnExibeNumerosSimbolos = New System.Windows.Forms.Button()
         Me.txtNumero = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnExibirNumero = New System.Windows.Forms.Button()
         Me.btnOrdenar = New System.Windows.Forms.Button()
         Me.txtOrdem = New System.Windows.Forms.TextBox()
         Me.SuspendLayout()
@@ -47,13 +47,13 @@ Partial Class Form1
         Me.btnExecutar.Text = "Executar"
         Me.btnExecutar.UseVisualStyleBackColor = True
         '
-        'TextBox1
+        'txtCultura
         '
-        Me.TextBox1.Location = New System.Drawing.Point(13, 43)
-        Me.TextBox1.Multiline = True
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(282, 156)
-        Me.TextBox1.TabIndex = 1
+        Me.txtCultura.Location = New System.Drawing.Point(13, 43)
+        Me.txtCultura.Multiline = True
+        Me.txtCultura.Name = "txtCultura"
+        Me.txtCultura.Size = New System.Drawing.Size(282, 156)
+        Me.txtCultura.TabIndex = 1
         '
         'btnCulturas
         '
@@ -132,14 +132,14 @@ Partial Class Form1
         Me.txtNumero.Size = New System.Drawing.Size(202, 20)
         Me.txtNumero.TabIndex = 10
         '
-        'Button1
+        'btnExibirNumero
         '
-        Me.Button1.Location = New System.Drawing.Point(556, 206)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 11
-        Me.Button1.Text = "Exibir"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnExibirNumero.Location = New System.Drawing.Point(556, 206)
+        Me.btnExibirNumero.Name = "btnExibirNumero"
+        Me.btnExibirNumero.Size = New System.Drawing.Size(75, 23)
+        Me.btnExibirNumero.TabIndex = 11
+        Me.btnExibirNumero.Text = "Exibir"
+        Me.btnExibirNumero.UseVisualStyleBackColor = True
         '
         'btnOrdenar
         '
@@ -165,7 +165,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(791, 428)
         Me.Controls.Add(Me.txtOrdem)
         Me.Controls.Add(Me.btnOrdenar)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnExibirNumero)
         Me.Controls.Add(Me.txtNumero)
         Me.Controls.Add(Me.btnExibeNumerosSimbolos)
         Me.Controls.Add(Me.txtNumerosSimbolo)
@@ -175,7 +175,7 @@ Partial Class Form1
         Me.Controls.Add(Me.txtDatasHorarios)
         Me.Controls.Add(Me.lstCulturas)
         Me.Controls.Add(Me.btnCulturas)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.txtCultura)
         Me.Controls.Add(Me.btnExecutar)
         Me.Name = "Form1"
         Me.Text = "INFO - Cultura"
@@ -184,7 +184,7 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents btnExecutar As System.Windows.Forms.Button
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCultura As System.Windows.Forms.TextBox
     Friend WithEvents btnCulturas As System.Windows.Forms.Button
     Friend WithEvents lstCulturas As System.Windows.Forms.ListBox
     Friend WithEvents txtDatasHorarios As System.Windows.Forms.TextBox
@@ -194,7 +194,7 @@ Partial Class Form1
     Friend WithEvents txtNumerosSimbolo As System.Windows.Forms.TextBox
     Friend WithEvents btnExibeNumerosSimbolos As System.Windows.Forms.Button
     Friend WithEvents txtNumero As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnExibirNumero As System.Windows.Forms.Button
     Friend WithEvents btnOrdenar As System.Windows.Forms.Button
     Friend WithEvents txtOrdem As System.Windows.Forms.TextBox
 

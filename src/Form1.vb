@@ -11,7 +11,7 @@ Public Class Form1
         Dim _culture As CultureInfo
         Try
             ' An unknown culture name makes the constructor throw. The catch shows a message and
-            ' returns, leaving TextBox1 as it was.
+            ' returns, leaving txtCultura as it was.
             Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
         Catch ex As Exception
             MsgBox("A cultura não é suportada.")
@@ -23,16 +23,16 @@ Public Class Form1
 
         ' Plain assignment resets the box here, while the other handlers append with &= and their
         ' output grows on every click.
-        TextBox1.Text = "CULTURA ATUAL : " & Environment.NewLine
-        TextBox1.Text = TextBox1.Text & "Nome        : " & _culture.Name & Environment.NewLine
+        txtCultura.Text = "CULTURA ATUAL : " & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Nome        : " & _culture.Name & Environment.NewLine
         ' For a specific culture such as es-ES, the parent is the neutral culture es.
-        TextBox1.Text = TextBox1.Text & "Nome Pai    : " & _culture.Parent.Name & Environment.NewLine
-        TextBox1.Text = TextBox1.Text & "Nome Exibido: " & _culture.DisplayName & Environment.NewLine
-        TextBox1.Text = TextBox1.Text & "Nome Inglês : " & _culture.EnglishName & Environment.NewLine
-        TextBox1.Text = TextBox1.Text & "Nome Nativo : " & _culture.NativeName & Environment.NewLine
-        TextBox1.Text = TextBox1.Text & "Nome ISO    : " & _culture.ThreeLetterISOLanguageName & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Nome Pai    : " & _culture.Parent.Name & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Nome Exibido: " & _culture.DisplayName & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Nome Inglês : " & _culture.EnglishName & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Nome Nativo : " & _culture.NativeName & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Nome ISO    : " & _culture.ThreeLetterISOLanguageName & Environment.NewLine
         ' This prints the calendar's type name.
-        TextBox1.Text = TextBox1.Text & "Calendário tipo : " & _culture.Calendar.ToString & Environment.NewLine
+        txtCultura.Text = txtCultura.Text & "Calendário tipo : " & _culture.Calendar.ToString & Environment.NewLine
 
 
     End Sub
@@ -148,7 +148,7 @@ Public Class Form1
         txtNumerosSimbolo.Text &= Thread.CurrentThread.CurrentCulture.EnglishName & " : " & _numero.ToString("c") & Environment.NewLine
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnExibirNumero_Click(sender As System.Object, e As System.EventArgs) Handles btnExibirNumero.Click
         Dim _numero As Double
         Dim _culture As CultureInfo
 

@@ -48,7 +48,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub Executar_MostraACulturaEsES_ESubstituiOTexto()
         Using _form = NovoForm()
-            Dim _linhas = Clicar(_form, "btnExecutar", "TextBox1")
+            Dim _linhas = Clicar(_form, "btnExecutar", "txtCultura")
             Assert.Equal({"CULTURA ATUAL : ",
                           "Nome        : es-ES",
                           "Nome Pai    : es",
@@ -57,7 +57,7 @@ Public Class Form1Tests
                           "Nome Nativo : español (España)",
                           "Nome ISO    : spa",
                           "Calendário tipo : System.Globalization.GregorianCalendar"}, _linhas)
-            Assert.Equal(_linhas, Clicar(_form, "btnExecutar", "TextBox1"))
+            Assert.Equal(_linhas, Clicar(_form, "btnExecutar", "txtCultura"))
         End Using
     End Sub
 
@@ -111,7 +111,7 @@ Public Class Form1Tests
     Public Sub Exibir_MostraReaisQualquerQueSejaACulturaDaThread()
         Using _form = NovoForm()
             Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-            Assert.Matches("^R\$\s5\.123\.456,00$", Clicar(_form, "Button1", "txtNumero").Single())
+            Assert.Matches("^R\$\s5\.123\.456,00$", Clicar(_form, "btnExibirNumero", "txtNumero").Single())
         End Using
     End Sub
 
