@@ -185,7 +185,7 @@ Public Class Form1
         _lista.Sort()
 
         For Each _item In _lista
-            txtOrdem.Text &= _item.ToString() & Environment.NewLine
+            txtOrdem.Text &= _item & Environment.NewLine
         Next
     End Sub
 End Class
